@@ -7,12 +7,12 @@ Public Class Form2Tests
 
     <Fact>
     Sub ShowsEachReadingTimesNormWithItsUnitAndKeepsTheLast()
-        Connect("5 3 4", "0.5", "1.25", "2")
+        Connect("5 3 2.5", "0.8", "1.25", "2")
         Dim form = Shown(New VB.Net_Beispiel.Form2())
         Assert.Equal("2", TextOf(form, "Label1"))
         Assert.Equal("N", TextOf(form, "Label2"))
         Pump(500)
-        Assert.Equal("8", TextOf(form, "Label1"))
+        Assert.Equal("5", TextOf(form, "Label1"))
     End Sub
 
     <Fact>

@@ -7,14 +7,14 @@ Public Class ProgrammTests
 
     <Fact>
     Sub ShowsThePortAndEachReadingTimesNormWithItsUnitAndKeepsTheLast()
-        Connect("5 3 4", "0.5", "1.25", "2")
+        Connect("5 3 2.5", "0.8", "1.25", "2")
         Dim form = Shown(New GSV_Beispielprogramm.Programm())
         Assert.Equal("1", TextOf(form, "Port"))
         Assert.Equal(": OK", TextOf(form, "Status"))
         Assert.Equal("2", TextOf(form, "Messwert"))
         Assert.Equal("N", TextOf(form, "Einheit"))
         Pump(500)
-        Assert.Equal("8", TextOf(form, "Messwert"))
+        Assert.Equal("5", TextOf(form, "Messwert"))
     End Sub
 
     <Fact>

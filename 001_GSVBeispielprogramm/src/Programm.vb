@@ -3,7 +3,7 @@ Public Class Programm
 
     'Arrays
     Private Unit As Integer 'Eine Gewichtseinheit in der 1 bis 19 steht
-    Private Norm As Integer 'Der Faktor zum Gewicht
+    Private Norm As Double 'Der Faktor zum Gewicht
     Private Freq As Double 'Frequenz abgefragt in ms
     private endMW As Double 'Endwert Messwert
     private mw As Double

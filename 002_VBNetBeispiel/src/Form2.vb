@@ -12,7 +12,7 @@ Public Class Form2
 
     Private no As Short
     Private Unit As Integer
-    Private Norm As Integer
+    Private Norm As Double
     Private Freq As Double
     Private endMW As Double
     Private mw As Double
@@ -68,7 +68,6 @@ Public Class Form2
     End Sub
 
     Private Sub Normholen()
-        ' Norm is an Integer, so the Double is rounded to a whole number, e.g. 2.4 becomes 2.
         Norm = GSVDispGetNorm(no)
     End Sub
 
