@@ -5,8 +5,8 @@ Public Class Programm
     Private Unit As Integer 'Eine Gewichtseinheit in der 1 bis 19 steht
     Private Norm As Double 'Der Faktor zum Gewicht
     Private Freq As Double 'Frequenz abgefragt in ms
-    private endMW As Double 'Endwert Messwert
-    private mw As Double
+    Private endMW As Double 'Endwert Messwert
+    Private mw As Double
     Private array() As String = {"mV/V", "kg", "g", "N", "cN", "V", "μm/m", "", "t", "kN", "lb", "oz", "kp", "lbf", "pdl", "mm", "m", "cNm", "Nm"}
 
     'Initialisierung des Hauptprogramms
