@@ -62,11 +62,9 @@ Public Class Programm
             ' e.g. mw 0.5 with Norm 4 shows 2.
             endMW = mw * Norm
             Messwert.Text = endMW
-            If array(Unit) = array(Unit) Then
-                ' Unit indexes this zero-based table of 19 entries, so only 0 to 18 work. Any
-                ' other value throws.
-                Einheit.Text = array(Unit)
-            End If
+            ' Unit indexes this zero-based table of 19 entries, so only 0 to 18 work. Any
+            ' other value throws.
+            Einheit.Text = array(Unit)
 
         End If
     End Sub

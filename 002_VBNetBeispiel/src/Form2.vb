@@ -78,10 +78,8 @@ Public Class Form2
             endMW = (mw * Norm)
             Label1.Text = endMW
 
-            If array(Unit) = array(Unit) Then
-                ' Unit must be 0 to 18, or the lookup throws.
-                Label2.Text = array(Unit)
-            End If
+            ' Unit must be 0 to 18, or the lookup throws.
+            Label2.Text = array(Unit)
         End If
 
     End Sub
