@@ -7,7 +7,7 @@ Public Class Programm
     Private Freq As Double 'Frequenz abgefragt in ms
     Private endMW As Double 'Endwert Messwert
     Private mw As Double
-    Private array() As String = {"mV/V", "kg", "g", "N", "cN", "V", "μm/m", "", "t", "kN", "lb", "oz", "kp", "lbf", "pdl", "mm", "m", "cNm", "Nm"}
+    Private UnitNames() As String = {"mV/V", "kg", "g", "N", "cN", "V", "μm/m", "", "t", "kN", "lb", "oz", "kp", "lbf", "pdl", "mm", "m", "cNm", "Nm"}
 
     'Initialisierung des Hauptprogramms
     Private Sub Hauptprogramm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -64,7 +64,7 @@ Public Class Programm
             Messwert.Text = endMW
             ' Unit indexes this zero-based table of 19 entries, so only 0 to 18 work. Any
             ' other value throws.
-            Einheit.Text = array(Unit)
+            Einheit.Text = UnitNames(Unit)
 
         End If
     End Sub

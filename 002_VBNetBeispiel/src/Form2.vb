@@ -19,7 +19,7 @@ Public Class Form2
     ''' <summary>
     ''' Index is the unit code from GSVDispGetUnit.
     ''' </summary>
-    Dim array As String() = {"mV/V", "kg", "g", "N", "cN", "V", "μm/m", "", "t", "kN", "lb", "oz", "kp", "lbf", "pdl", "mm", "m", "cNm", "Nm"}
+    Dim UnitNames As String() = {"mV/V", "kg", "g", "N", "cN", "V", "μm/m", "", "t", "kN", "lb", "oz", "kp", "lbf", "pdl", "mm", "m", "cNm", "Nm"}
 
     ''' <summary>
     ''' Entry points are bound by ordinal, so each alias must match the MEGSV export.
@@ -79,7 +79,7 @@ Public Class Form2
             Label1.Text = endMW
 
             ' Unit must be 0 to 18, or the lookup throws.
-            Label2.Text = array(Unit)
+            Label2.Text = UnitNames(Unit)
         End If
 
     End Sub
